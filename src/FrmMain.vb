@@ -47,7 +47,7 @@ Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         Try
         Catch ex As Exception
@@ -57,9 +57,10 @@ Public Class FrmMain
             ' The pointer stays hidden over the form for the whole slideshow.
             Cursor.Hide()
             Timer.Enabled = True
-            ' DoLoop calls itself at the end of every cycle and never returns normally, so Load
-            ' never finishes. The form is painted and key presses and clicks are handled only
-            ' through the DoEvents calls inside DoLoop.
+            ' This runs on Shown, after Load has returned, because Mono maximizes and focuses the
+            ' form only then. DoLoop calls itself at the end of every cycle and never returns
+            ' normally, so this handler never finishes. The form is painted and key presses and
+            ' clicks are handled only through the DoEvents calls inside DoLoop.
             DoLoop()
         Catch ex As Exception
 
