@@ -31,7 +31,7 @@ Module Program
 
     ' True when the centre and the far corner of the screen both show the colour.
     Function ScreenIs(colour As Color) As Boolean
-        Dim file As String = Path.GetTempFileName() & ".png"
+        Dim file As String = Path.Combine(Path.GetTempPath(), "PrayForAmerica-screen.png")
         Run("import", "-window root " & file)
         Try
             Using shot As New Bitmap(file)
