@@ -55,8 +55,9 @@ Module Program
     ' Starts a copy and waits until the first slide shows and a window other than focusedBefore
     ' (another copy's) has the focus.
     Function StartShown(Optional focusedBefore As String = "") As Process
+        Dim firstSlide As Color = SlideColour("_01_Savior")
         Dim copy As Process = Start()
-        Dim shown As Boolean = WaitFor(Function() ScreenIs(SlideColour("_01_Savior")) AndAlso Run("xdotool", "getactivewindow") <> focusedBefore, 30)
+        Dim shown As Boolean = WaitFor(Function() ScreenIs(firstSlide) AndAlso Run("xdotool", "getactivewindow") <> focusedBefore, 30)
         If Not shown Then Kill(copy)
         Assert.True(shown)
         Return copy
