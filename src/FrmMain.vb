@@ -58,9 +58,9 @@ Public Class FrmMain
             Cursor.Hide()
             Timer.Enabled = True
             ' This runs on Shown, after Load has returned, because Mono maximizes and focuses the
-            ' form only then. DoLoop calls itself at the end of every cycle and never returns
-            ' normally, so this handler never finishes. The form is painted and key presses and
-            ' clicks are handled only through the DoEvents calls inside DoLoop.
+            ' form only then. DoLoop starts its cycle again at the end of every cycle and never
+            ' returns normally, so this handler never finishes. The form is painted and key
+            ' presses and clicks are handled only through the DoEvents calls inside DoLoop.
             DoLoop()
         Catch ex As Exception
 
@@ -68,6 +68,7 @@ Public Class FrmMain
     End Sub
 
     Public Sub DoLoop()
+NextCycle:
         Try
             Dim i As Integer = 0
             Me.BackgroundImage = My.Resources._01_Savior
@@ -372,9 +373,9 @@ Public Class FrmMain
             Me.BackgroundImage = Nothing
 
 
-            ' This starts the cycle again from the first image. It runs on the same thread, inside
-            ' the current call.
-            DoLoop()
+            ' This starts the cycle again from the first image, within the current call, so the
+            ' stack does not grow from one cycle to the next.
+            GoTo NextCycle
         Catch ex As Exception
 
             ' If any step throws, the cycle restarts from the first image instead of leaving the
