@@ -4,7 +4,7 @@ Imports System.Threading
 ''' stretched to fill the screen. All slide timing runs on the UI thread.
 ''' </summary>
 Public Class FrmMain
-    Private Declare Function ShowCursor Lib "user32" (ByVal bShow As Long) As Long
+    Private Declare Function ShowCursor Lib "user32" (ByVal bShow As Integer) As Integer
     Dim intWaitTime As Long = 0
     ''' <summary>
     ''' End stops the whole process at once. Any route that closes this form therefore ends the
