@@ -30,10 +30,16 @@ Public Class FrmMain
             ' copies close as well. The ".vshost" name is the Visual Studio hosting process used
             ' while debugging.
             For Each P As Process In Process.GetProcessesByName("Pray_For_America")
-                P.Kill()
+                Try
+                    P.Kill()
+                Catch
+                End Try
             Next
             For Each oP As Process In Process.GetProcessesByName("Pray_For_America.vshost")
-                oP.Kill()
+                Try
+                    oP.Kill()
+                Catch
+                End Try
             Next
             Me.Close()
             GC.Collect()
@@ -411,10 +417,16 @@ NextCycle:
             ' A click closes the slideshow the same way a key press does. The form has no child
             ' controls, so every click lands on the form itself.
             For Each P As Process In Process.GetProcessesByName("Pray_For_America")
-                P.Kill()
+                Try
+                    P.Kill()
+                Catch
+                End Try
             Next
             For Each oP As Process In Process.GetProcessesByName("Pray_For_America.vshost")
-                oP.Kill()
+                Try
+                    oP.Kill()
+                Catch
+                End Try
             Next
             Me.Close()
             GC.Collect()
