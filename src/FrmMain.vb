@@ -53,7 +53,7 @@ Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FrmMain_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         Try
         Catch ex As Exception
