@@ -24,8 +24,7 @@ Public Class FrmMain
     ''' </summary>
     Private Sub FrmMain_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Try
-            Dim aa As Integer
-            aa = ShowCursor(-1)
+            ShowCursor(-1)
             ' This kills every process with this name, this instance included, so other running
             ' copies close as well. The ".vshost" name is the Visual Studio hosting process used
             ' while debugging.
@@ -76,7 +75,6 @@ Public Class FrmMain
     Public Sub DoLoop()
 NextCycle:
         Try
-            Dim i As Integer = 0
             Me.BackgroundImage = My.Resources._01_Savior
             ' Each image is held as fifteen one-second steps (15 × 1000 ms = 15 s) rather than one
             ' long sleep, so DoEvents runs once a second. A key press or click can therefore wait
